@@ -264,6 +264,7 @@ Public Class Form1
             Else
                 cmbpicker.SelectedIndex = 1
             End If
+            apply_date_format()
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
@@ -935,6 +936,7 @@ Public Class Form1
 
     Private Sub calculate()
         Try
+            reset_values()
             kick_off()
             ' Despite the name, this holds every weekday the user chose to exclude, not only
             ' Saturday and Sunday.
@@ -1222,8 +1224,9 @@ Public Class Form1
 #Region "RESETS VARIABLES FOR REACH RUN"
 
     Private Sub reset_values()
-        ' Nothing sets the Integer fields to 0 and the String to Nothing, so no suffix carries
-        ' into the next run.
+        ' Nothing sets the Integer fields to 0 and the String to Nothing, so no suffix or mode
+        ' carries into the next run: a run whose check fails calculates nothing.
+        prog_mode = Nothing
         result_int = Nothing
         result_add = Nothing
         ignore_dur = Nothing
