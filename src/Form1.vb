@@ -247,7 +247,9 @@ Public Class Form1
             cmbpicker.Items.Add(date_tempholder.ToString("MM.dd.yy"))
 
 
-            If My.Settings.date_format = 1 Then
+            If My.Settings.date_format = 0 Then
+                cmbpicker.SelectedIndex = 0
+            ElseIf My.Settings.date_format = 1 Then
                 cmbpicker.SelectedIndex = 1
             ElseIf My.Settings.date_format = 2 Then
                 cmbpicker.SelectedIndex = 2
@@ -315,9 +317,11 @@ Public Class Form1
     Private Sub save_date_format()
         Try
 
-            ' For indexes 1 to 6 the stored value is the combo index itself, which
+            ' For indexes 0 to 6 the stored value is the combo index itself, which
             ' change_date_format reads back as SelectedIndex.
-            If cmbpicker.SelectedIndex = 1 Then
+            If cmbpicker.SelectedIndex = 0 Then
+                My.Settings.date_format = 0
+            ElseIf cmbpicker.SelectedIndex = 1 Then
                 My.Settings.date_format = 1
             ElseIf cmbpicker.SelectedIndex = 2 Then
                 My.Settings.date_format = 2

@@ -6,20 +6,20 @@ Public Class DateFormatTests
         Dim f As Form1 = Open()
         Try
             f.txtdate1.Text = "05-Jan-2015"
-            f.cmbpicker.SelectedIndex = 5
+            f.cmbpicker.SelectedIndex = 0
             Raise(f.cmbpicker, "OnSelectionChangeCommitted", EventArgs.Empty)
-            Assert.Equal(5, My.Settings.date_format)
-            Assert.Equal("01/05/15", f.txtdate1.Text)
+            Assert.Equal(0, My.Settings.date_format)
+            Assert.Equal("05-Jan-2015", f.txtdate1.Text)
         Finally
             f.Close()
         End Try
 
         Dim g As Form1 = Shown()
         Try
-            Assert.Equal(5, g.cmbpicker.SelectedIndex)
+            Assert.Equal(0, g.cmbpicker.SelectedIndex)
             Fill(g, g.RadioButton3, "05-Jan-2015", "", "5", "", g.CheckBox10)
             g.Button4.PerformClick()
-            Assert.Equal("01/09/15", g.Label7.Text)
+            Assert.Equal("09-Jan-2015", g.Label7.Text)
         Finally
             g.Close()
         End Try
