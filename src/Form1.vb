@@ -348,6 +348,8 @@ Public Class Form1
 
     Private Sub apply_date_format()
         Try
+            ' The boxes still show the previous format until they are redrawn below.
+            Dim shown_format As String = str_date_format
             If cmbpicker.SelectedIndex = 0 Then
                 DateTimePicker1.CustomFormat = "dd-MMM-yyyy"
 
@@ -393,17 +395,30 @@ Public Class Form1
             ' IsDate guards CDate, which throws on text it cannot read. Entries that are already
             ' valid are redrawn in the new format.
             If IsDate(txtdate1.Text) = True Then
-                txtdate1.Text = CDate(txtdate1.Text).ToString(str_date_format)
+                txtdate1.Text = read_date(txtdate1, DateTimePicker1, shown_format).ToString(str_date_format)
             End If
 
             If IsDate(txtdate2.Text) = True Then
-                txtdate2.Text = CDate(txtdate2.Text).ToString(str_date_format)
+                txtdate2.Text = read_date(txtdate2, DateTimePicker2, shown_format).ToString(str_date_format)
             End If
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
         End Try
     End Sub
+
+    ' A box that still shows its picker's value in shown_format (by default the current format)
+    ' reads as that value. CDate alone reads a two-digit year in a fixed hundred-year window
+    ' (1930 to 2029 here), so 05-Jan-2035, once shown as 05-Jan-35, would come back as 1935.
+    Private Function read_date(ByVal box As TextBox, ByVal picker As DateTimePicker, Optional ByVal shown_format As String = Nothing) As Date
+        If shown_format = Nothing Then
+            shown_format = str_date_format
+        End If
+        If box.Text = picker.Value.ToString(shown_format) Then
+            Return picker.Value.Date
+        End If
+        Return CDate(box.Text)
+    End Function
 
 #End Region
 
@@ -862,31 +877,31 @@ Public Class Form1
                         Exit Sub
                     End If
                 Else
-                    If (CDate(txtdate1.Text) > CDate(txtdate2.Text)) Then
+                    If (read_date(txtdate1, DateTimePicker1) > read_date(txtdate2, DateTimePicker2)) Then
                         MessageBox.Show("The start date is greater than the finish date.")
                         Exit Sub
                     End If
 
                     ' Assigning a DateTimePicker Value outside MinDate..MaxDate throws, so the
                     ' range is checked before the assignment below.
-                    If (CDate(txtdate1.Text) < DateTimePicker1.MinDate Or CDate(txtdate1.Text) > DateTimePicker1.MaxDate) Then
+                    If (read_date(txtdate1, DateTimePicker1) < DateTimePicker1.MinDate Or read_date(txtdate1, DateTimePicker1) > DateTimePicker1.MaxDate) Then
                         MessageBox.Show("Ensure you've entered the correct start date.")
                         Exit Sub
                     Else 'If valid start date set corresponding picker date value and textbox text
                         ' Order matters here. Assigning the start value first raises
                         ' DateTimePicker2.MinDate to it. The finish is then checked against that
                         ' new minimum and passes, because the order check above already holds.
-                        DateTimePicker1.Value = CDate(txtdate1.Text)
+                        DateTimePicker1.Value = read_date(txtdate1, DateTimePicker1)
                         ' Re-rendering from the picker value rewrites whatever the user typed in
                         ' the chosen display format.
                         txtdate1.Text = DateTimePicker1.Value.ToString(str_date_format)
                     End If
 
-                    If (CDate(txtdate2.Text) < DateTimePicker2.MinDate Or CDate(txtdate2.Text) > DateTimePicker2.MaxDate) Then
+                    If (read_date(txtdate2, DateTimePicker2) < DateTimePicker2.MinDate Or read_date(txtdate2, DateTimePicker2) > DateTimePicker2.MaxDate) Then
                         MessageBox.Show("Ensure you've entered the correct finish date.")
                         Exit Sub
                     Else 'If valid finish date set corresponding picker date value and textbox text
-                        DateTimePicker2.Value = CDate(txtdate2.Text)
+                        DateTimePicker2.Value = read_date(txtdate2, DateTimePicker2)
                         txtdate2.Text = DateTimePicker2.Value.ToString(str_date_format)
                     End If
 
@@ -901,11 +916,11 @@ Public Class Form1
                     MessageBox.Show("Ensure you've entered the correct finish date and typed in the duration.")
                     Exit Sub
                 Else 'If invalid finish date are entered relay error message & stop program from executing further
-                    If (CDate(txtdate2.Text) < DateTimePicker2.MinDate Or CDate(txtdate2.Text) > DateTimePicker2.MaxDate) Then
+                    If (read_date(txtdate2, DateTimePicker2) < DateTimePicker2.MinDate Or read_date(txtdate2, DateTimePicker2) > DateTimePicker2.MaxDate) Then
                         MessageBox.Show("Ensure you've entered the correct finish date.")
                         Exit Sub
                     Else 'If valid finish date set corresponding picker date value and textbox text
-                        DateTimePicker2.Value = CDate(txtdate2.Text)
+                        DateTimePicker2.Value = read_date(txtdate2, DateTimePicker2)
                         txtdate2.Text = DateTimePicker2.Value.ToString(str_date_format)
                     End If
                 End If
@@ -917,11 +932,11 @@ Public Class Form1
                     MessageBox.Show("Ensure you've entered the correct start date and typed in the duration.")
                     Exit Sub
                 Else 'If invalid start date are entered relay error message & stop program from executing further
-                    If (CDate(txtdate1.Text) < DateTimePicker1.MinDate Or CDate(txtdate1.Text) > DateTimePicker1.MaxDate) Then
+                    If (read_date(txtdate1, DateTimePicker1) < DateTimePicker1.MinDate Or read_date(txtdate1, DateTimePicker1) > DateTimePicker1.MaxDate) Then
                         MessageBox.Show("Ensure you've entered the correct start date.")
                         Exit Sub
                     Else 'If valid start date set corresponding picker date value and textbox text
-                        DateTimePicker1.Value = CDate(txtdate1.Text)
+                        DateTimePicker1.Value = read_date(txtdate1, DateTimePicker1)
                         txtdate1.Text = DateTimePicker1.Value.ToString(str_date_format)
                     End If
                 End If
@@ -1361,11 +1376,11 @@ Public Class Form1
                 If IsDate(txtdate1.Text) Then
                     ' The range is checked first because assigning Value outside the picker's
                     ' limits throws. In mode 1 the finish picker's minimum is the start date.
-                    If (CDate(txtdate1.Text) < DateTimePicker1.MinDate Or CDate(txtdate1.Text) > DateTimePicker1.MaxDate) Then
+                    If (read_date(txtdate1, DateTimePicker1) < DateTimePicker1.MinDate Or read_date(txtdate1, DateTimePicker1) > DateTimePicker1.MaxDate) Then
                         MessageBox.Show("Ensure you've entered the correct start date.")
                         Exit Sub
                     Else 'If valid start date set corresponding picker date value and textbox text
-                        DateTimePicker1.Value = CDate(txtdate1.Text)
+                        DateTimePicker1.Value = read_date(txtdate1, DateTimePicker1)
                         txtdate1.Text = DateTimePicker1.Value.ToString(str_date_format)
                         enter_calculate()
                     End If 'If valid start date set corresponding picker date value and textbox text
@@ -1384,11 +1399,11 @@ Public Class Form1
                 If IsDate(txtdate2.Text) Then
                     ' In mode 1 a finish earlier than the start fails here, because the finish
                     ' picker's MinDate equals the start.
-                    If (CDate(txtdate2.Text) < DateTimePicker2.MinDate Or CDate(txtdate2.Text) > DateTimePicker2.MaxDate) Then
+                    If (read_date(txtdate2, DateTimePicker2) < DateTimePicker2.MinDate Or read_date(txtdate2, DateTimePicker2) > DateTimePicker2.MaxDate) Then
                         MessageBox.Show("Ensure you've entered the correct finish date.")
                         Exit Sub
                     Else 'If valid finish date set corresponding picker date value and textbox text
-                        DateTimePicker2.Value = CDate(txtdate2.Text)
+                        DateTimePicker2.Value = read_date(txtdate2, DateTimePicker2)
                         txtdate2.Text = DateTimePicker2.Value.ToString(str_date_format)
                         enter_calculate()
                     End If 'If valid finish date set corresponding picker date value and textbox text
@@ -1406,11 +1421,11 @@ Public Class Form1
             ' Leaving the box only normalises a valid date and never calculates. Unreadable text
             ' stays as typed until Enter reports it.
             If IsDate(txtdate1.Text) Then
-                If (CDate(txtdate1.Text) < DateTimePicker1.MinDate Or CDate(txtdate1.Text) > DateTimePicker1.MaxDate) Then
+                If (read_date(txtdate1, DateTimePicker1) < DateTimePicker1.MinDate Or read_date(txtdate1, DateTimePicker1) > DateTimePicker1.MaxDate) Then
                     MessageBox.Show("Ensure you've entered the correct start date.")
                     Exit Sub
                 Else 'If valid start date set corresponding picker date value and textbox text
-                    DateTimePicker1.Value = CDate(txtdate1.Text)
+                    DateTimePicker1.Value = read_date(txtdate1, DateTimePicker1)
                     txtdate1.Text = DateTimePicker1.Value.ToString(str_date_format)
                 End If
             End If 'is date function
@@ -1423,11 +1438,11 @@ Public Class Form1
     Private Sub txtdate2_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txtdate2.LostFocus
         Try
             If IsDate(txtdate2.Text) Then
-                If (CDate(txtdate2.Text) < DateTimePicker2.MinDate Or CDate(txtdate2.Text) > DateTimePicker2.MaxDate) Then
+                If (read_date(txtdate2, DateTimePicker2) < DateTimePicker2.MinDate Or read_date(txtdate2, DateTimePicker2) > DateTimePicker2.MaxDate) Then
                     MessageBox.Show("Ensure you've entered the correct finish date.")
                     Exit Sub
                 Else 'If valid finish date set corresponding picker date value and textbox text
-                    DateTimePicker2.Value = CDate(txtdate2.Text)
+                    DateTimePicker2.Value = read_date(txtdate2, DateTimePicker2)
                     txtdate2.Text = DateTimePicker2.Value.ToString(str_date_format)
                 End If
             End If 'is date function
@@ -1478,24 +1493,24 @@ Public Class Form1
                         Exit Sub
                     End If
                 Else
-                    If (CDate(txtdate1.Text) > CDate(txtdate2.Text)) Then
+                    If (read_date(txtdate1, DateTimePicker1) > read_date(txtdate2, DateTimePicker2)) Then
                         MessageBox.Show("The start date is greater than the finish date.")
                         Exit Sub
                     End If
 
-                    If (CDate(txtdate1.Text) < DateTimePicker1.MinDate Or CDate(txtdate1.Text) > DateTimePicker1.MaxDate) Then
+                    If (read_date(txtdate1, DateTimePicker1) < DateTimePicker1.MinDate Or read_date(txtdate1, DateTimePicker1) > DateTimePicker1.MaxDate) Then
                         MessageBox.Show("Ensure you've entered the correct start date.")
                         Exit Sub
                     Else 'If valid start date set corresponding picker date value and textbox text
-                        DateTimePicker1.Value = CDate(txtdate1.Text)
+                        DateTimePicker1.Value = read_date(txtdate1, DateTimePicker1)
                         txtdate1.Text = DateTimePicker1.Value.ToString(str_date_format)
                     End If
 
-                    If (CDate(txtdate2.Text) < DateTimePicker2.MinDate Or CDate(txtdate2.Text) > DateTimePicker2.MaxDate) Then
+                    If (read_date(txtdate2, DateTimePicker2) < DateTimePicker2.MinDate Or read_date(txtdate2, DateTimePicker2) > DateTimePicker2.MaxDate) Then
                         MessageBox.Show("Ensure you've entered the correct finish date.")
                         Exit Sub
                     Else 'If valid finish date set corresponding picker date value and textbox text
-                        DateTimePicker2.Value = CDate(txtdate2.Text)
+                        DateTimePicker2.Value = read_date(txtdate2, DateTimePicker2)
                         txtdate2.Text = DateTimePicker2.Value.ToString(str_date_format)
                     End If
 
@@ -1508,11 +1523,11 @@ Public Class Form1
                     MessageBox.Show("Ensure you've entered the correct finish date and typed in the duration.")
                     Exit Sub
                 Else 'If invalid finish date are entered relay error message & stop program from executing further
-                    If (CDate(txtdate2.Text) < DateTimePicker2.MinDate Or CDate(txtdate2.Text) > DateTimePicker2.MaxDate) Then
+                    If (read_date(txtdate2, DateTimePicker2) < DateTimePicker2.MinDate Or read_date(txtdate2, DateTimePicker2) > DateTimePicker2.MaxDate) Then
                         MessageBox.Show("Ensure you've entered the correct finish date.")
                         Exit Sub
                     Else 'If valid finish date set corresponding picker date value and textbox text
-                        DateTimePicker2.Value = CDate(txtdate2.Text)
+                        DateTimePicker2.Value = read_date(txtdate2, DateTimePicker2)
                         txtdate2.Text = DateTimePicker2.Value.ToString(str_date_format)
                     End If
                 End If
@@ -1524,11 +1539,11 @@ Public Class Form1
                     MessageBox.Show("Ensure you've entered the correct start date and typed in the duration.")
                     Exit Sub
                 Else 'If invalid start date are entered relay error message & stop program from executing further
-                    If (CDate(txtdate1.Text) < DateTimePicker1.MinDate Or CDate(txtdate1.Text) > DateTimePicker1.MaxDate) Then
+                    If (read_date(txtdate1, DateTimePicker1) < DateTimePicker1.MinDate Or read_date(txtdate1, DateTimePicker1) > DateTimePicker1.MaxDate) Then
                         MessageBox.Show("Ensure you've entered the correct start date.")
                         Exit Sub
                     Else 'If valid start date set corresponding picker date value and textbox text
-                        DateTimePicker1.Value = CDate(txtdate1.Text)
+                        DateTimePicker1.Value = read_date(txtdate1, DateTimePicker1)
                         txtdate1.Text = DateTimePicker1.Value.ToString(str_date_format)
                     End If
                 End If

@@ -22,6 +22,12 @@ Public Class CalculateTests
             f.Button4.PerformClick()
             Assert.Equal("09-Jan-15", f.Label7.Text)
             Assert.Equal("$ 500.00", f.Label12.Text)
+            ' Leaving the box shows 05-Jan-2035 as 05-Jan-35; the count must still start on Friday 5 January 2035.
+            f.txtdate1.Text = "05-Jan-2035"
+            f.TextBox1.Text = "1"
+            Raise(f.txtdate1, "OnLostFocus", EventArgs.Empty)
+            f.Button4.PerformClick()
+            Assert.Equal("05-Jan-35", f.Label7.Text)
         Finally
             f.Close()
         End Try

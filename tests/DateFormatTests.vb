@@ -5,11 +5,12 @@ Public Class DateFormatTests
     Public Sub A_picked_date_format_is_saved_and_in_force_at_the_next_start()
         Dim f As Form1 = Open()
         Try
-            f.txtdate1.Text = "05-Jan-2015"
+            f.txtdate1.Text = "05-Jan-2035"
+            Raise(f.txtdate1, "OnLostFocus", EventArgs.Empty)
             f.cmbpicker.SelectedIndex = 0
             Raise(f.cmbpicker, "OnSelectionChangeCommitted", EventArgs.Empty)
             Assert.Equal(0, My.Settings.date_format)
-            Assert.Equal("05-Jan-2015", f.txtdate1.Text)
+            Assert.Equal("05-Jan-2035", f.txtdate1.Text)
         Finally
             f.Close()
         End Try
