@@ -1370,7 +1370,7 @@ Public Class Form1
 
 #Region " DYNAMICALLY UPDATE DATE CUSTOMERS ENTERS IN TEXTBOX"
 
-    Private Sub txtdate1_KeyPress(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtdate1.KeyDown
+    Private Sub txtdate1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtdate1.KeyDown
         Try
             If e.KeyData = Keys.Enter Then
                 If IsDate(txtdate1.Text) Then
@@ -1393,7 +1393,7 @@ Public Class Form1
         End Try
     End Sub
 
-    Private Sub txtdate2_KeyPress(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtdate2.KeyDown
+    Private Sub txtdate2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtdate2.KeyDown
         Try
             If e.KeyData = Keys.Enter Then
                 If IsDate(txtdate2.Text) Then
@@ -1452,7 +1452,7 @@ Public Class Form1
         End Try
     End Sub
 
-    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As KeyEventArgs) Handles TextBox1.KeyDown
+    Private Sub TextBox1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles TextBox1.KeyDown
         Try
             If e.KeyData = Keys.Enter Then
                 enter_calculate()
@@ -1462,7 +1462,7 @@ Public Class Form1
         End Try
     End Sub
 
-    Private Sub TextBox2_KeyPress(ByVal sender As Object, ByVal e As KeyEventArgs) Handles TextBox2.KeyDown
+    Private Sub TextBox2_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles TextBox2.KeyDown
         Try
             If e.KeyData = Keys.Enter Then
                 enter_calculate()
