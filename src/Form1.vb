@@ -957,36 +957,34 @@ Public Class Form1
         Try
             reset_values()
             kick_off()
-            ' Despite the name, this holds every weekday the user chose to exclude, not only
-            ' Saturday and Sunday.
-            Dim weekendDays As List(Of DayOfWeek) = New List(Of DayOfWeek)()
+            Dim excludedDays As List(Of DayOfWeek) = New List(Of DayOfWeek)()
 
             If CheckBox1.Checked = True Then 'Ignore Monday
-                weekendDays.Add(DayOfWeek.Monday)
+                excludedDays.Add(DayOfWeek.Monday)
             End If
 
             If CheckBox2.Checked = True Then 'Ignore Tuesday
-                weekendDays.Add(DayOfWeek.Tuesday)
+                excludedDays.Add(DayOfWeek.Tuesday)
             End If
 
             If CheckBox3.Checked = True Then ' Ignore Wednesday
-                weekendDays.Add(DayOfWeek.Wednesday)
+                excludedDays.Add(DayOfWeek.Wednesday)
             End If
 
             If CheckBox4.Checked = True Then  ' Ignore Thursday
-                weekendDays.Add(DayOfWeek.Thursday)
+                excludedDays.Add(DayOfWeek.Thursday)
             End If
 
             If CheckBox5.Checked = True Then ' Ignores Fridays.
-                weekendDays.Add(DayOfWeek.Friday)
+                excludedDays.Add(DayOfWeek.Friday)
             End If
 
             If CheckBox6.Checked = True Then ' Ignores Saturdays.
-                weekendDays.Add(DayOfWeek.Saturday)
+                excludedDays.Add(DayOfWeek.Saturday)
             End If
 
             If CheckBox7.Checked = True Then 'Ignores Sundays.
-                weekendDays.Add(DayOfWeek.Sunday)
+                excludedDays.Add(DayOfWeek.Sunday)
             End If
 
             ' Choices are saved before calculating, so they persist even if the calculation
@@ -999,7 +997,7 @@ Public Class Form1
                 My.Settings.Save()
                 ' .Date drops any time of day from the picker values. The flags are: include
                 ' start, include finish, exclude federal holidays.
-                Dim numDays As Integer = DateCalculator.GetNumberOfDays(DateTimePicker1.Value.Date, DateTimePicker2.Value.Date, weekendDays, CheckBox10.Checked, CheckBox9.Checked, CheckBox8.Checked)
+                Dim numDays As Integer = DateCalculator.GetNumberOfDays(DateTimePicker1.Value.Date, DateTimePicker2.Value.Date, excludedDays, CheckBox10.Checked, CheckBox9.Checked, CheckBox8.Checked)
                 result_int = numDays.ToString("###,##0")
                 ' result_string must run before Label7 is set below, because it fills result_add.
                 ' cost_string reads result_int.
@@ -1010,14 +1008,14 @@ Public Class Form1
             ElseIf prog_mode = 3 Then
                 My.Settings.calc_op = 3
                 My.Settings.Save()
-                Dim finDate As Date = DateCalculator.GetEndDate(DateTimePicker1.Value.Date, Convert.ToInt32(TextBox1.Text), weekendDays, CheckBox10.Checked, CheckBox9.Checked, CheckBox8.Checked)
+                Dim finDate As Date = DateCalculator.GetEndDate(DateTimePicker1.Value.Date, Convert.ToInt32(TextBox1.Text), excludedDays, CheckBox10.Checked, CheckBox9.Checked, CheckBox8.Checked)
                 Label7.Text = finDate.ToString(str_date_format)
                 cost_string()
 
             ElseIf prog_mode = 2 Then
                 My.Settings.calc_op = 2
                 My.Settings.Save()
-                Dim startDate As Date = DateCalculator.GetStartDate(DateTimePicker2.Value.Date, Convert.ToInt32(TextBox1.Text), weekendDays, CheckBox10.Checked, CheckBox9.Checked, CheckBox8.Checked)
+                Dim startDate As Date = DateCalculator.GetStartDate(DateTimePicker2.Value.Date, Convert.ToInt32(TextBox1.Text), excludedDays, CheckBox10.Checked, CheckBox9.Checked, CheckBox8.Checked)
                 Label7.Text = startDate.ToString(str_date_format)
                 cost_string()
             End If
