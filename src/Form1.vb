@@ -1252,7 +1252,7 @@ Public Class Form1
 
 #End Region
 
-#Region "TURNS THE 4TH WEDNESDAY OF NOV INTO A DATE"
+#Region "TURNS THE 4TH THURSDAY OF NOV INTO A DATE"
 
     ' Returns the date of the given day of the week in the given week
     ' of the month specified in dt.
@@ -1307,23 +1307,17 @@ Public Class Form1
     ' Builds the list of federal holidays for the given year.
     Public Function getHolidayList(ByVal vYear As Integer) As List(Of Date)
 
-        Dim d1 As Integer = 1
-        Dim d2 As Integer = 2
-        Dim d3 As Integer = 3
-        Dim d4 As Integer = 4
-        Dim d5 As Integer = 5
-
         Dim hList As List(Of Date) = New List(Of Date)()
-        hList.Add(DateSerial(vYear, 1, 1)) '  'New Year's Day (January 1)
-        hList.Add(GetNthDayOfNthWeek(DateSerial(vYear, 1, 1), DayOfWeek.Monday, d3)) ' Martin Luther King Jr., Day (Third Monday in January)
-        hList.Add(GetNthDayOfNthWeek(DateSerial(vYear, 2, 1), DayOfWeek.Monday, d3)) ' Presidents' Day (Third Monday in February)
+        hList.Add(DateSerial(vYear, 1, 1)) ' New Year's Day (January 1)
+        hList.Add(GetNthDayOfNthWeek(DateSerial(vYear, 1, 1), DayOfWeek.Monday, 3)) ' Martin Luther King Jr., Day (Third Monday in January)
+        hList.Add(GetNthDayOfNthWeek(DateSerial(vYear, 2, 1), DayOfWeek.Monday, 3)) ' Presidents' Day (Third Monday in February)
         ' Week 5 relies on the step-back in GetNthDayOfNthWeek to give the last Monday of May.
-        hList.Add(GetNthDayOfNthWeek(DateSerial(vYear, 5, 1), DayOfWeek.Monday, d5)) ' Memorial Day (Last Monday in May)
+        hList.Add(GetNthDayOfNthWeek(DateSerial(vYear, 5, 1), DayOfWeek.Monday, 5)) ' Memorial Day (Last Monday in May)
         hList.Add(DateSerial(vYear, 7, 4)) ' Independence Day (July 4)
-        hList.Add(GetNthDayOfNthWeek(DateSerial(vYear, 9, 1), DayOfWeek.Monday, d1)) ' Labor Day (First Monday in September)
-        hList.Add(GetNthDayOfNthWeek(DateSerial(vYear, 10, 1), DayOfWeek.Monday, d2)) ' Columbus Day (Second Monday in October)
+        hList.Add(GetNthDayOfNthWeek(DateSerial(vYear, 9, 1), DayOfWeek.Monday, 1)) ' Labor Day (First Monday in September)
+        hList.Add(GetNthDayOfNthWeek(DateSerial(vYear, 10, 1), DayOfWeek.Monday, 2)) ' Columbus Day (Second Monday in October)
         hList.Add(DateSerial(vYear, 11, 11)) 'Veteran's Day (November 11)
-        hList.Add(GetNthDayOfNthWeek(DateSerial(vYear, 11, 1), DayOfWeek.Thursday, d4)) ' Thanksgiving Day (fourth Thursday in November)
+        hList.Add(GetNthDayOfNthWeek(DateSerial(vYear, 11, 1), DayOfWeek.Thursday, 4)) ' Thanksgiving Day (fourth Thursday in November)
         hList.Add(DateSerial(vYear, 12, 25)) ' Christmas Day (December 25)
 
         Dim i As Integer
@@ -1338,7 +1332,7 @@ Public Class Form1
             End If
             ' Both tests read o, the original date, so a Saturday already moved to Friday is not
             ' moved again.
-            If (CInt(o.DayOfWeek) = 0) Then
+            If (o.DayOfWeek = DayOfWeek.Sunday) Then
                 hList(i) = o.AddDays(1)
             End If
         Next
