@@ -496,7 +496,7 @@ Public Class Form1
         If e.KeyChar = "-" And TextBox2.SelectionStart = 0 Then 'allow minus sign, but only in first position.
             e.Handled = False
         End If
-        If e.KeyChar = Chr(13) And TextBox2.Text = "." Then
+        If e.KeyChar = ControlChars.Cr And TextBox2.Text = "." Then
             TextBox2.Clear()
         End If
 
@@ -677,10 +677,9 @@ Public Class Form1
         RadioButton1.Checked = False
         RadioButton2.Checked = True
         RadioButton3.Checked = False
-        ' 1/1/1753 is the earliest date a DateTimePicker accepts, so in this mode the finish
-        ' picker has no start-based lower bound. Day and month are both 1, so the text converts
-        ' the same under month-first and day-first cultures.
-        DateTimePicker2.MinDate = "1/1/1753"
+        ' MinimumDateTime (1 Jan 1753) is the earliest date a DateTimePicker accepts, so in this
+        ' mode the finish picker has no start-based lower bound.
+        DateTimePicker2.MinDate = DateTimePicker.MinimumDateTime
         Label5.Visible = True
         TextBox1.Visible = True
         Label1.Visible = False
@@ -772,7 +771,7 @@ Public Class Form1
         RadioButton2.Checked = False
         RadioButton3.Checked = True
         ' As in calc_op_2, this clears the lower bound that mode 1 ties to the start picker.
-        DateTimePicker2.MinDate = "1/1/1753"
+        DateTimePicker2.MinDate = DateTimePicker.MinimumDateTime
         Label5.Visible = True
         TextBox1.Visible = True
         Label1.Visible = True
