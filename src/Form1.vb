@@ -47,7 +47,6 @@ Public Class Form1
             p.X = Me.Location.X + (e.X - MouseDownX)
             p.Y = Me.Location.Y + (e.Y - MouseDownY)
             Me.Location = p
-            p = New Point()
         End If
     End Sub
 #End Region
@@ -78,7 +77,6 @@ Public Class Form1
             p.X = Me.Location.X + (e.X - MouseDownX)
             p.Y = Me.Location.Y + (e.Y - MouseDownY)
             Me.Location = p
-            p = New Point()
         End If
     End Sub
 
@@ -107,7 +105,6 @@ Public Class Form1
             p.X = Me.Location.X + (e.X - MouseDownX)
             p.Y = Me.Location.Y + (e.Y - MouseDownY)
             Me.Location = p
-            p = New Point()
         End If
     End Sub
 
@@ -131,7 +128,6 @@ Public Class Form1
             p.X = Me.Location.X + (e.X - MouseDownX)
             p.Y = Me.Location.Y + (e.Y - MouseDownY)
             Me.Location = p
-            p = New Point()
         End If
     End Sub
 
@@ -282,8 +278,6 @@ Public Class Form1
             ' starting display format.
             If str_date_format = Nothing Then
                 DateTimePicker1.CustomFormat = "dd-MMM-yy"
-
-                DateTimePicker1.CustomFormat = "dd-MMM-yy"
                 str_date_format = "dd-MMM-yy"
             End If
             DateTimePicker2.MinDate = DateTimePicker1.Value
@@ -352,42 +346,26 @@ Public Class Form1
             Dim shown_format As String = str_date_format
             If cmbpicker.SelectedIndex = 0 Then
                 DateTimePicker1.CustomFormat = "dd-MMM-yyyy"
-
-                DateTimePicker1.CustomFormat = "dd-MMM-yyyy"
                 str_date_format = "dd-MMM-yyyy"
             ElseIf cmbpicker.SelectedIndex = 1 Then
-                DateTimePicker1.CustomFormat = "dd-MMM-yy"
-
                 DateTimePicker1.CustomFormat = "dd-MMM-yy"
                 str_date_format = "dd-MMM-yy"
             ElseIf cmbpicker.SelectedIndex = 2 Then
                 DateTimePicker1.CustomFormat = "ddMMMyyyy"
-
-                DateTimePicker1.CustomFormat = "ddMMMyyyy"
                 str_date_format = "ddMMMyyyy"
             ElseIf cmbpicker.SelectedIndex = 3 Then
-                DateTimePicker1.CustomFormat = "dd/MMM/yyyy"
-
                 DateTimePicker1.CustomFormat = "dd/MMM/yyyy"
                 str_date_format = "dd/MMM/yyyy"
             ElseIf cmbpicker.SelectedIndex = 4 Then
                 DateTimePicker1.CustomFormat = "MM-dd-yy"
-
-                DateTimePicker1.CustomFormat = "MM-dd-yy"
                 str_date_format = "MM-dd-yy"
             ElseIf cmbpicker.SelectedIndex = 5 Then
-                DateTimePicker1.CustomFormat = "MM/dd/yy"
-
                 DateTimePicker1.CustomFormat = "MM/dd/yy"
                 str_date_format = "MM/dd/yy"
             ElseIf cmbpicker.SelectedIndex = 6 Then
                 DateTimePicker1.CustomFormat = "MM.dd.yy"
-
-                DateTimePicker1.CustomFormat = "MM.dd.yy"
                 str_date_format = "MM.dd.yy"
             Else
-                DateTimePicker1.CustomFormat = "dd-MMM-yy"
-
                 DateTimePicker1.CustomFormat = "dd-MMM-yy"
                 str_date_format = "dd-MMM-yy"
             End If
