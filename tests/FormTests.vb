@@ -1,4 +1,4 @@
-' The window's own jobs: restoring the last run, the day buttons, the key filters, saving on
+' What the window itself does: restoring the last run, the day buttons, the key filters, saving on
 ' close, moving, minimising and closing the borderless form, and the links.
 Public Class FormTests
 
